@@ -490,7 +490,7 @@ Namespace ASP
             UpdatePanel1 = panel
             panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control9))
             panel.ID = "UpdatePanel1"
-            DirectCast(panel, IAttributeAccessor).SetAttribute("style", "width: 100%; height: 100%; box-sizing: border-box; border: 1px solid lightgray")
+            If TypeOf CObj(panel) Is IAttributeAccessor Then DirectCast(CObj(panel), IAttributeAccessor).SetAttribute("style", "width: 100%; height: 100%; box-sizing: border-box; border: 1px solid lightgray")
             result = panel
             Return result
         End Function

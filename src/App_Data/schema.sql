@@ -1,0 +1,17 @@
+-- The tables the department issue marking list reads.
+CREATE TABLE outlet (
+  ouc_code VARCHAR(20) NOT NULL PRIMARY KEY,
+  ouc_desc VARCHAR(100) NOT NULL
+);
+
+-- One row an issue: from the outlet IM_OUC_CODE to the outlet IM_TO_OUC_CODE.
+CREATE TABLE DEPTISSUEMAST (
+  IM_NO VARCHAR(30) NOT NULL PRIMARY KEY,
+  IM_REQ_NO VARCHAR(30),
+  IM_DATE DATE,
+  IM_CLINIC VARCHAR(100),
+  IM_KIT_NAME VARCHAR(100),
+  IM_OUC_CODE VARCHAR(20) NOT NULL,
+  IM_TO_OUC_CODE VARCHAR(20) NOT NULL,
+  IM_RECEIVED_BY VARCHAR(100)
+);
