@@ -81,6 +81,7 @@ Public Class Indent_DepartmentIssueMarking
         Catch ex As Exception
             Dim genfun As New GenFunction
             genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            genfun.RunScript(Me, "ShowError('Error','Unable to list the issues, please try again ');", False)
         End Try
 
     End Sub

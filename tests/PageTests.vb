@@ -96,7 +96,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub ListingFails_WritesTheLogAndStillAnswers()
+    Public Sub ListingFails_WritesTheLogAndShowsTheError()
         Dim logFile As String = Environment.GetEnvironmentVariable("LOG_FILE")
         Dim before As Long = If(File.Exists(logFile), New FileInfo(logFile).Length, 0)
         Dim browser As HttpClient = SignedIn()
@@ -104,6 +104,7 @@ Public Class PageTests
         Try
             Dim page As String = browser.GetStringAsync(PagePath & "?Module=CD").Result
             Assert.Contains("lblSearchFilter", page)
+            Assert.Contains("ShowError('Error','Unable to list the issues, please try again ');", page)
         Finally
             Execute("RENAME TABLE DEPTISSUEMAST_AWAY TO DEPTISSUEMAST")
         End Try
