@@ -29,8 +29,7 @@ Namespace ASP
 
         Protected Overrides ReadOnly Property SupportAutoEvents As Boolean
             Get
-                Dim result As Boolean = False
-                Return result
+                Return False
             End Get
         End Property
 
@@ -222,9 +221,7 @@ Namespace ASP
         End Function
 
         Public Sub __DataBinding__control11(sender As Object, e As EventArgs)
-            Dim item As RepeaterItem
             Dim cell As HtmlTableCell = CType(sender, HtmlTableCell)
-            item = CType(cell.BindingContainer, RepeaterItem)
             cell.Visible = CBool(IIf(hdnKitName.Value = "Y", True, False))
         End Sub
 
@@ -332,9 +329,7 @@ Namespace ASP
         End Function
 
         Public Sub __DataBinding__control16(sender As Object, e As EventArgs)
-            Dim item As RepeaterItem
             Dim cell As HtmlTableCell = CType(sender, HtmlTableCell)
-            item = CType(cell.BindingContainer, RepeaterItem)
             cell.Visible = CBool(IIf(hdnKitName.Value = "Y", True, False))
         End Sub
 
@@ -564,8 +559,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Public Overrides Function GetTypeHashCode() As Integer
-            Dim result As Integer = 1629958389
-            Return result
+            Return 1629958389
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
