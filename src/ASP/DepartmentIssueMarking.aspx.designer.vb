@@ -243,12 +243,12 @@ Namespace ASP
             literal.SetStaticString(0, vbCrLf & "                                <tr onclick=""PopupDetails(this);"">" & vbCrLf & "                                    <td style=""text-align: left;"">" & vbCrLf & "                                        ")
             literal.SetStaticString(1, vbCrLf & "                                    </td>" & vbCrLf & "                                    <td style=""text-align: left;"">" & vbCrLf & "                                        ")
             literal.SetStaticString(2, vbCrLf & "                                        ")
-            AddHandler literal.DataBinding, AddressOf __DataBind__control13
+            AddHandler literal.DataBinding, AddressOf __DataBinding__control13
             result = literal
             Return result
         End Function
 
-        Public Sub __DataBind__control13(sender As Object, e As EventArgs)
+        Public Sub __DataBinding__control13(sender As Object, e As EventArgs)
             Dim item As RepeaterItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             item = CType(literal.BindingContainer, RepeaterItem)
@@ -283,12 +283,12 @@ Namespace ASP
             literal.SetStaticString(0, vbCrLf & "                                    </td>" & vbCrLf & "                                    <td style=""text-align: left;"">" & vbCrLf & "                                        ")
             literal.SetStaticString(1, vbCrLf & "                                    </td>" & vbCrLf & "                                    <td style=""text-align: left;"">" & vbCrLf & "                                        ")
             literal.SetStaticString(2, vbCrLf & "                                    </td>" & vbCrLf & "                                     ")
-            AddHandler literal.DataBinding, AddressOf __DataBind__control15
+            AddHandler literal.DataBinding, AddressOf __DataBinding__control15
             result = literal
             Return result
         End Function
 
-        Public Sub __DataBind__control15(sender As Object, e As EventArgs)
+        Public Sub __DataBinding__control15(sender As Object, e As EventArgs)
             Dim item As RepeaterItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             item = CType(literal.BindingContainer, RepeaterItem)
@@ -302,12 +302,12 @@ Namespace ASP
             Dim literal As New DataBoundLiteralControl(2, 1)
             literal.SetStaticString(0, vbCrLf & "                                        ")
             literal.SetStaticString(1, vbCrLf & "                                    ")
-            AddHandler literal.DataBinding, AddressOf __DataBind__control17
+            AddHandler literal.DataBinding, AddressOf __DataBinding__control17
             result = literal
             Return result
         End Function
 
-        Public Sub __DataBind__control17(sender As Object, e As EventArgs)
+        Public Sub __DataBinding__control17(sender As Object, e As EventArgs)
             Dim item As RepeaterItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             item = CType(literal.BindingContainer, RepeaterItem)
@@ -341,12 +341,12 @@ Namespace ASP
             literal.SetStaticString(0, vbCrLf & "                                    <td style=""text-align: left;"">" & vbCrLf & "                                        ")
             literal.SetStaticString(1, vbCrLf & "                                    </td>" & vbCrLf & "                                    <td style=""text-align: left;"">" & vbCrLf & "                                        ")
             literal.SetStaticString(2, vbCrLf & "                                    </td>" & vbCrLf & "                                </tr>" & vbCrLf & "                            ")
-            AddHandler literal.DataBinding, AddressOf __DataBind__control18
+            AddHandler literal.DataBinding, AddressOf __DataBinding__control18
             result = literal
             Return result
         End Function
 
-        Public Sub __DataBind__control18(sender As Object, e As EventArgs)
+        Public Sub __DataBinding__control18(sender As Object, e As EventArgs)
             Dim item As RepeaterItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             item = CType(literal.BindingContainer, RepeaterItem)
